@@ -59,7 +59,7 @@ Module [Module]
                 MsgBox(e.Exception.ToString())
             End Sub
 
-        Application.Run(New FrmMain())
+        Application.Run(New FrmMain(Args))
 
     End Sub
 
