@@ -50,7 +50,6 @@ Public Class FrmMain
     End Sub
 
     Private Sub BrowseButton_Click(sender As Object, e As EventArgs) Handles BrowseButton.Click
-        TargetDirFolderBrowserDialog.SelectedPath = TargetDirTextBox.Text
         If TargetDirFolderBrowserDialog.ShowDialog(Me) = DialogResult.OK Then
             TargetDirTextBox.Text = TargetDirFolderBrowserDialog.SelectedPath
         End If
