@@ -96,13 +96,13 @@ Namespace My
 
             Public Overrides ReadOnly Property ExpressInstallLiveTip() As String
                 Get
-                    Return "Install the software in its standard configuration." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "{0} will install in {1}" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Setup will create shortcut at Desktop and Start Menu." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "User interface language is same with Windows."
+                    Return "Install the software in its standard configuration." & Global.Microsoft.VisualBasic.vbCrLf & "{0} will install in {1}" & Global.Microsoft.VisualBasic.vbCrLf & "Setup will create shortcut at Desktop and Start Menu." & Global.Microsoft.VisualBasic.vbCrLf & "User interface language is same with Windows."
                 End Get
             End Property
 
             Public Overrides ReadOnly Property ExpressInstallTip() As String
                 Get
-                    Return "Install the software in its standard configuration." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "{0} will install in {1}" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Setup will create shortcut at Desktop and Start Menu." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "User interface language is same with Windows." & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "Reserve the default Windows Shell."
+                    Return "Install the software in its standard configuration." & Global.Microsoft.VisualBasic.vbCrLf & "{0} will install in {1}" & Global.Microsoft.VisualBasic.vbCrLf & "Setup will create shortcut at Desktop and Start Menu." & Global.Microsoft.VisualBasic.vbCrLf & "User interface language is same with Windows." & Global.Microsoft.VisualBasic.vbCrLf & "Reserve the default Windows Shell."
                 End Get
             End Property
 
@@ -214,13 +214,13 @@ Namespace My
 
             Public Overrides ReadOnly Property ExpressInstallLiveTip() As String
                 Get
-                    Return "安裝程序將會使用標準設定。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "{0} 將會被安裝於 {1}" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "安裝程式將會在「桌面」與「開始功能表」中建立捷徑" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "使用者介面語言與 Windows 相同"
+                    Return "安裝程序將會使用標準設定。" & Global.Microsoft.VisualBasic.vbCrLf & "{0} 將會被安裝於 {1}" & Global.Microsoft.VisualBasic.vbCrLf & "安裝程式將會在「桌面」與「開始功能表」中建立捷徑" & Global.Microsoft.VisualBasic.vbCrLf & "使用者介面語言與 Windows 相同"
                 End Get
             End Property
 
             Public Overrides ReadOnly Property ExpressInstallTip() As String
                 Get
-                    Return "安裝程序將會使用標準設定。" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "{0} 將會被安裝於 {1}" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "安裝程式將會在「桌面」與「開始功能表」中建立捷徑" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "使用者介面語言與 Windows 相同" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "使用 Windows 預設介面"
+                    Return "安裝程序將會使用標準設定。" & Global.Microsoft.VisualBasic.vbCrLf & "{0} 將會被安裝於 {1}" & Global.Microsoft.VisualBasic.vbCrLf & "安裝程式將會在「桌面」與「開始功能表」中建立捷徑" & Global.Microsoft.VisualBasic.vbCrLf & "使用者介面語言與 Windows 相同" & Global.Microsoft.VisualBasic.vbCrLf & "使用 Windows 預設介面"
                 End Get
             End Property
 
